@@ -16,8 +16,8 @@ Class Emailf
         I = 1
 
         Do
-            If Mid(SYSAFENForm.SYSAFENCall.Text, I, 1) = " " Then Exit Do
-            SYSAFENCallD = SYSAFENCallD & Mid(SYSAFENForm.SYSAFENCall.Text, I, 1)
+            If Mid(SYSAFENForm.db_call1, I, 1) = " " Then Exit Do
+            SYSAFENCallD = SYSAFENCallD & Mid(SYSAFENForm.db_call1, I, 1)
             I = I + 1
         Loop While I <= 12
         If Len(SYSAFENCallD) = 0 Then
@@ -106,8 +106,8 @@ Class Emailf
         I = 1
 
         Do
-            If Mid(SYSAFENForm.SYSAFENCall.Text, I, 1) = " " Then Exit Do
-            SYSAFENCall = SYSAFENCall & Mid(SYSAFENForm.SYSAFENCall.Text, I, 1)
+            If Mid(SYSAFENForm.db_call1, I, 1) = " " Then Exit Do
+            SYSAFENCall = SYSAFENCall & Mid(SYSAFENForm.db_call1, I, 1)
             I = I + 1
         Loop While I <= 12
         Dim abser As String

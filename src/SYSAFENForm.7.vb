@@ -186,18 +186,18 @@ Partial Public Class SYSAFENForm
 				PrintLine(2, "       ____________________________________________________________________________")
 				PrintLine(2, "       Station                                 | Gewichtsaufteilung             kg")
 				PrintLine(2, "       ¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯|¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯")
-				PrintLine(2, "       TX: " & Left(db_tx, 20) & " Pout: " & db_pw & "W | " & tkm1 & tkm4)
-				PrintLine(2, "       RX: " & Left(db_rx, 20) & " E.St: " & Left(db_est, 8) & " | " & tkm2 & tkm5)
+				PrintLine(2, "       TX: " & VB.Left(db_tx, 20) & " Pout: " & db_pw & "W | " & tkm1 & tkm4)
+				PrintLine(2, "       RX: " & VB.Left(db_rx, 20) & " E.St: " & VB.Left(db_est, 8) & " | " & tkm2 & tkm5)
 				
-				PrintLine(2, "       Ant: " & Left(db_ant, 20) & "Code: " & Left(SYSAFENAnt.Text, 8) & " | " & tkm3 & tkm6)
-				PrintLine(2, "       m über Grund: " & Left(db_anth, 4) & "                      | Gesamtgewicht                " & tkm7)
+				PrintLine(2, "       Ant: " & VB.Left(db_ant, 20) & "Code: " & VB.Left(SYSAFENAnt.Text, 8) & " | " & tkm3 & tkm6)
+				PrintLine(2, "       m über Grund: " & VB.Left(db_anth, 4) & "                      | Gesamtgewicht                " & tkm7)
 				
 				PrintLine(2, "       ¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯")
 				PrintLine(2, "  ")
 				
 				PrintLine(2, "       Gesamtkilometerzahl:   " & db_pktges & "             km/QSO :   " & db_pkt)
 				' Right keeps the last five characters, so a longer count is cut on the left.
-				PrintLine(2, "       Anzahl Verbindungen:   " & Right(db_anz, 5) & "                ODX :   " & db_odx & "  " & BBTODXCall.Text & " in " & BBTODXLoc.Text)
+				PrintLine(2, "       Anzahl Verbindungen:   " & VB.Right(db_anz, 5) & "                ODX :   " & db_odx & "  " & BBTODXCall.Text & " in " & BBTODXLoc.Text)
 				PrintLine(2, "       Länder Anzahl      :   " & db_la)
 				PrintLine(2, "       Länder gearbeitet  :   " & SYSAFENLand(0).Text & " " & SYSAFENLand(1).Text & " " & SYSAFENLand(2).Text & " " & SYSAFENLand(3).Text & " " & SYSAFENLand(4).Text & " " & SYSAFENLand(5).Text & " " & SYSAFENLand(6).Text)
 				
@@ -209,7 +209,7 @@ Partial Public Class SYSAFENForm
 				For i = ri To 1 Step -1
 					If Mid(db_name, i, 1) <> " " Then Exit For
 				Next i
-				db_name1 = Left(db_name, i)
+				db_name1 = VB.Left(db_name, i)
 				
 				PrintLine(2, "       Ich bestätige die Richtigkeit dieser Angaben:   " & db_name1 & ", " & SYSAFENCallR)
 				

@@ -132,7 +132,7 @@ Partial Public Class SYSAFENForm
 
         ' The password is stored encrypted in the settings file and is only decrypted here, just
         ' before it goes into the credentials.
-        Dim skey As New Simple3Des("KEY_PLACEHOLDER")
+        Dim skey As New Simple3Des("B#B*T!")
         Dim s As String = skey.DecryptData(Pwd)
         Pwd = s
 

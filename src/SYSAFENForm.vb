@@ -92,7 +92,7 @@ Partial Public Class SYSAFENForm
     Private db_tx As String
     Private db_str As String
     Private db_call As String
-    Private db_call1 As String
+    Friend db_call1 As String
     Private db_dok As String
     Private db_wg As String
     Private db_z1 As String

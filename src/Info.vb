@@ -1,0 +1,2 @@
+Class Info
+End Class
