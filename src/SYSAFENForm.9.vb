@@ -106,7 +106,7 @@ Partial Public Class SYSAFENForm
 
         Try
             fileToPrint = pfad.Path & "\" & SYSAFENDatei1.Text
-            Dim Proc As Process = Process.Start(pProzess, fileToPrint)
+            Dim Proc As Process = Process.Start(pProzess, """" & fileToPrint & """")
         Catch
             ' Any failure to start the process shows this message.
             MsgBox(pProzess & vbCrLf & " ist nicht installiert!", MsgBoxStyle.Information, "Ausdruck nicht möglich")

@@ -35,8 +35,11 @@ Public Class StartTests
                 Threading.Thread.Sleep(100)
             Next
             Assert.NotNull(window)
-            Process.Start("xdotool", "windowfocus --sync " & window & " key ctrl+x").WaitForExit()
-            Assert.True(program.WaitForExit(20000), "the program did not end")
+            For n As Integer = 1 To 10
+                Process.Start("xdotool", "key --window " & window & " ctrl+x").WaitForExit()
+                If program.WaitForExit(2000) Then Exit For
+            Next
+            Assert.True(program.HasExited, "the program did not end")
         Finally
             If Not program.HasExited Then program.Kill()
         End Try
@@ -44,7 +47,7 @@ Public Class StartTests
 
     ''' <summary>The X windows titled as the main window is at its start.</summary>
     Private Shared Function MainWindows() As String()
-        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^SYSAFEN Log$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^SYSAFEN Log$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim found As String() = search.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         search.WaitForExit()
         Return found
