@@ -101,11 +101,6 @@ Public Module Helpers
         GetType(Control).GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
     End Sub
 
-    ''' <summary>The open window of the given type, or Nothing.</summary>
-    Public Function OpenWindow(Of T As Form)() As T
-        Return Read(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault())
-    End Function
-
     ''' <summary>
     ''' Puts a command of the given name first on PATH that writes its arguments into the file it
     ''' returns, so a test sees what the program hands to an outside program.
