@@ -28,6 +28,7 @@ Partial Public Class SYSAFENForm
 			FileNam = db_call1 & "_" & Mid(bbtdatum, 9, 2) & Mid(bbtdatum, 4, 2) & "_" & SYSAFENSekt.Text & ".TXT"
 			
 			bbtout = pfad.Path & "\" & FileNam
+			bbtdateiout = FileNam
 			' Output mode replaces any file of the same name.
 			FileOpen(2, bbtout, OpenMode.Output)
 			

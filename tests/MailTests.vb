@@ -46,7 +46,13 @@ Public Class MailTests
         server.Start()
         Try
             Dim session As Task(Of String) = Task.Run(Function() Receive(server))
-            Assert.Single(Run(Sub() F.Emailsend.PerformClick()))
+            Dim shown As String = Nothing
+            Assert.Single(Run(Sub() F.Emailsend.PerformClick(),
+                              Function(box)
+                                  shown = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                                  Return DialogResult.OK
+                              End Function))
+            Assert.StartsWith("Mail incl. DL1ABC_2608_A.TXT DL1ABCL.txt an entries@contest.example", shown)
             Dim mail As String = session.Result
             For Each part As String In {"MAIL FROM:<dl1abc@example.org>", "RCPT TO:<entries@contest.example>", "dl1abc" & vbLf & "geheim",
                                         "Subject: SYSAFEN Sommer", "Anbei mein Log", "DL1ABC_2608_A.TXT", "DL1ABCL.txt"}
