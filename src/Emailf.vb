@@ -27,15 +27,18 @@ Class Emailf
 
             ok = False
             ok = Dir(konstdatei) <> ""
-            If ok Then
-                FileOpen(4, konstdatei, OpenMode.Input)
-                Input(4, vorspann)
-                Input(4, maildaten)
-                For I = 0 To 10
-                    Input(4, konst(I))
-                Next
-            End If
-            FileClose(4)
+            Try
+                If ok Then
+                    FileOpen(4, konstdatei, OpenMode.Input)
+                    Input(4, vorspann)
+                    Input(4, maildaten)
+                    For I = 0 To 10
+                        Input(4, konst(I))
+                    Next
+                End If
+            Finally
+                FileClose(4)
+            End Try
             I = 1
             abser = ""
             Do While I <= Len(maildaten) AndAlso Mid(maildaten, I, 1) <> ";"

@@ -63,6 +63,7 @@ Partial Public Class SYSAFENForm
             Drucken.Enabled = True
             Menue23.Enabled = True
         End If
+        MyPrintPreviewDialog.Dispose()
 
     End Sub
 
@@ -87,6 +88,7 @@ Partial Public Class SYSAFENForm
         ' The whole text is drawn in one call at 50/120 and HasMorePages is never set, so output
         ' is always a single page.
         e.Graphics.DrawString(log, out_font, Brushes.Black, i, y)
+        out_font.Dispose()
 
 
     End Sub

@@ -41,6 +41,7 @@ Partial Public Class SYSAFENForm
                 If SYSAFENDatei0.Text <> "Keine Datei ausgewählt" Then
                     SYSAFENDatei0.Text = "Datei unzulässig"
                 End If
+                Exit Sub
             End Try
             Dim d0 As String = SYSAFENDatei0.Text
             ' Lines before the "[REG1TEST;1]" header set the red error text, but finding the

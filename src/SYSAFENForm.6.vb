@@ -172,6 +172,7 @@ Partial Public Class SYSAFENForm
         GoTo mitGewicht1
 ohneGewicht1:
         rkg(0).Text = 0
+        Resume mitGewicht1
 
 mitGewicht1:
         If rkg(0).Text = 0 Then rkg(0).Text = ""
@@ -181,6 +182,7 @@ mitGewicht1:
         GoTo mitGewicht2
 ohneGewicht2:
         rkg(1).Text = 0
+        Resume mitGewicht2
 
 mitGewicht2:
         If rkg(1).Text = 0 Then rkg(1).Text = ""
@@ -190,6 +192,7 @@ mitGewicht2:
         GoTo Summe2
 ohneGewichtAP:
         rkg(2).Text = 0
+        Resume Summe2
 
 Summe2:
         On Error GoTo 0

@@ -29,7 +29,9 @@ Partial Public Class SYSAFENForm
 			
 			bbtout = pfad.Path & "\" & FileNam
 			bbtdateiout = FileNam
-			' Output mode replaces any file of the same name.
+			' Output mode replaces any file of the same name. Channel 2 is freed first, in case an
+			' earlier run stopped before closing it.
+			FileClose(2)
 			FileOpen(2, bbtout, OpenMode.Output)
 			
 			If Deckblatt.Checked = True Then

@@ -88,42 +88,42 @@ Partial Public Class SYSAFENForm
         FileClose(4)   ' Alle geoffneten Dateien schliessen. 
 
         ' maildaten holds sender, recipient, subject, host, user and encrypted password, each
-        ' ended by ";", and everything after the sixth ";" is the body. Each of the six fields
-        ' must be followed by ";" or this scan does not stop.
+        ' ended by ";", and everything after the sixth ";" is the body. Fields missing at the end
+        ' stay empty.
         i1 = 1
         Abs = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             Abs = Abs & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
         i1 = i1 + 1
         Empf = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             Empf = Empf & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
         i1 = i1 + 1
         Betr = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             Betr = Betr & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
         i1 = i1 + 1
         Host = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             Host = Host & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
 
         i1 = i1 + 1
         User = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             User = User & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
         i1 = i1 + 1
         Pwd = ""
-        Do While Mid(maildaten, i1, 1) <> ";"
+        Do While i1 <= Len(maildaten) AndAlso Mid(maildaten, i1, 1) <> ";"
             Pwd = Pwd & Mid(maildaten, i1, 1)
             i1 = i1 + 1
         Loop
@@ -131,9 +131,10 @@ Partial Public Class SYSAFENForm
         i1 = i1 + 1
 
         ' The password is stored encrypted in the settings file and is only decrypted here, just
-        ' before it goes into the credentials.
+        ' before it goes into the credentials. An empty one stays empty.
         Dim skey As New Simple3Des("B#B*T!")
-        Dim s As String = skey.DecryptData(Pwd)
+        Dim s As String = ""
+        If Pwd <> "" Then s = skey.DecryptData(Pwd)
         Pwd = s
 
         Inh = ""
@@ -142,11 +143,15 @@ Partial Public Class SYSAFENForm
             i1 = i1 + 1
         Loop
 
+        ' Both attached files stay open until the attachments are disposed, whether sending works
+        ' or not.
+        Dim mailMsg As New MailMessage()
         Try
 
-            Dim mailMsg As New MailMessage()
             Dim att As New Attachment(bbtout)
+            mailMsg.Attachments.Add(att)
             Dim att1 As New Attachment(pfad.Path & "\" & SYSAFENDateiL)
+            mailMsg.Attachments.Add(att1)
             Dim mailClient As New SmtpClient
 
             mailMsg.From = New MailAddress(Abs)
@@ -156,8 +161,6 @@ Partial Public Class SYSAFENForm
             mailMsg.Subject = Betr
             mailMsg.Body = Inh
 
-            mailMsg.Attachments.Add(att)
-            mailMsg.Attachments.Add(att1)
             mailMsg.IsBodyHtml = False ' Text ist kein Html 
 
             mailClient.Host = Host
@@ -168,8 +171,13 @@ Partial Public Class SYSAFENForm
             MsgBox("Mail incl. " & bbtdateiout & " " & SYSAFENDateiL & " an " & Empf & "gesendet")
 
         Catch fx As FormatException
+            MsgBox(fx.Message)
         Catch ex As Net.Mail.SmtpException
             MsgBox(ex.Message)
+        Catch ax As Exception
+            MsgBox(ax.Message)
+        Finally
+            mailMsg.Attachments.Dispose()
         End Try
 
     End Sub
@@ -218,13 +226,13 @@ Partial Public Class SYSAFENForm
 
         ' The first field of the header line is skipped. Only the phone number in the second field
         ' is used.
-        Do While Mid(vorspann, i1, 1) <> ";"
+        Do While i1 <= Len(vorspann) AndAlso Mid(vorspann, i1, 1) <> ";"
             i1 = i1 + 1
         Loop
 
         i1 = i1 + 1
         SYSAFENTelefon.Text = ""
-        Do While Mid(vorspann, i1, 1) <> ";"
+        Do While i1 <= Len(vorspann) AndAlso Mid(vorspann, i1, 1) <> ";"
             SYSAFENTelefon.Text = SYSAFENTelefon.Text & Mid(vorspann, i1, 1)
             i1 = i1 + 1
         Loop
@@ -558,6 +566,7 @@ Partial Public Class SYSAFENForm
             Loop
             FileClose(4)   ' Alle geoffneten Dateien schliessen. 
         Catch ex As Exception
+            FileClose(4)
             MsgBox(My.Application.Info.DirectoryPath, 64, "EU_COUNTRY.TXT nicht vorhanden!")
         End Try
     End Sub

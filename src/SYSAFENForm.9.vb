@@ -17,13 +17,14 @@ Partial Public Class SYSAFENForm
         Dim linesPerPage As Single = 70
         Dim count As Integer = 0
         Dim leftMargin As Single = ev.MarginBounds.Left
-        ' Held as Object, so the height access below is late-bound and needs Option Strict Off.
+        ' The line count below uses the height inside the margins, not this paper height, so
+        ' every line stays on the printable area.
         Dim paperSize As Object = ev.PageSettings.PaperSize
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
         Dim yPos As Single = 0
         ' Berechne aktuelle Anzahl Linien 
-        linesPerPage = paperSize.height / _
+        linesPerPage = ev.MarginBounds.Height / _
                     printFont.GetHeight(ev.Graphics)
         ' Drucke den Text aus.
         'next line
@@ -63,7 +64,7 @@ Partial Public Class SYSAFENForm
         Dim setpg As PageSetupDialog = New PageSetupDialog()
         fileToPrint = pfad.Path & "\" & SYSAFENDatei1.Text
 
-        If fileToPrint = "" Then
+        If SYSAFENDatei1.Text = "" Then
             Exit Sub
 
 

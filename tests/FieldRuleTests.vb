@@ -33,6 +33,12 @@ Public Class FieldRuleTests
                 Raise(F.rkg(2), "Leave")
             End Sub)
         Assert.Equal("3  4 7", Read(Function() String.Join(" ", F.rkg(0).Text, F.rkg(1).Text, F.rkg(2).Text, F.rkg(3).Text)))
+        Run(Sub()
+                F.rkg(0).Text = "a"
+                F.rkg(1).Text = "b"
+                Raise(F.rkg(1), "Leave")
+            End Sub)
+        Assert.Equal("  4 4", Read(Function() String.Join(" ", F.rkg(0).Text, F.rkg(1).Text, F.rkg(2).Text, F.rkg(3).Text)))
     End Sub
 
     <Fact>

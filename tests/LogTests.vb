@@ -30,6 +30,12 @@ Public Class LogTests
         OpenLog(NewLogFolder(), "kein.edi")
         Assert.Equal("Datei unzulässig", Read(Function() F.SYSAFENDatei0.Text))
         Assert.Equal("", Read(Function() F.SYSAFENCall.Text))
+
+        Dim folder As String = NewLogFolder()
+        Run(Sub() F.pfad.Path = folder)
+        IO.File.Delete(Path.Combine(folder, "DL1ABC.edi"))
+        Run(Sub() F.datei.SelectedIndex = F.datei.Items.IndexOf("DL1ABC.edi"))
+        Assert.Equal("Datei unzulässig", Read(Function() F.SYSAFENDatei0.Text))
     End Sub
 
     <Fact>

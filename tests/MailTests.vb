@@ -53,6 +53,7 @@ Public Class MailTests
                                   Return DialogResult.OK
                               End Function))
             Assert.StartsWith("Mail incl. DL1ABC_2608_A.TXT DL1ABCL.txt an entries@contest.example", shown)
+            Run(Sub() F.Schreiben.PerformClick())
             Dim mail As String = session.Result
             For Each part As String In {"MAIL FROM:<dl1abc@example.org>", "RCPT TO:<entries@contest.example>", "dl1abc" & vbLf & "geheim",
                                         "Subject: SYSAFEN Sommer", "Anbei mein Log", "DL1ABC_2608_A.TXT", "DL1ABCL.txt"}
@@ -61,6 +62,19 @@ Public Class MailTests
         Finally
             server.Stop()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmailSendenWithoutMailDataSaysSo()
+        Dim folder As String = NewLogFolder()
+        OpenLog(folder, "DL1ABC.edi")
+        Dim lines As String() = IO.File.ReadAllLines(StationFile)
+        lines(1) = """"""
+        IO.File.WriteAllLines(StationFile, lines)
+        OpenLog(folder, "DL1ABC.edi")
+        Run(Sub() F.Schreiben.PerformClick())
+        Assert.Single(Run(Sub() F.Emailsend.PerformClick()))
+        Run(Sub() F.Schreiben.PerformClick())
     End Sub
 
     ''' <summary>

@@ -33,6 +33,15 @@ Public Class StationFileTests
         Run(Sub() TelviRel.My.MyProject.Forms.InfoS.Close())
         Assert.Equal("DL1ABC", shown(0))
         Assert.Contains("A Wank Garmisch;J;10368;YAGI  ;Transceiver", shown(1))
+
+        lines = IO.File.ReadAllLines(StationFile)
+        lines(0) = """"""
+        IO.File.WriteAllLines(StationFile, lines)
+        Run(Sub()
+                F.SYSAFENAnt.Text = ""
+                F.Menue11.PerformClick()
+            End Sub)
+        Assert.Equal({"YAGI  ", ""}, Read(Function() {F.SYSAFENAnt.Text, F.SYSAFENTelefon.Text}))
     End Sub
 
     <Fact>
