@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports Microsoft.VisualBasic.Compatibility
 Imports VB = Microsoft.VisualBasic
-Imports System.IO
 Partial Public Class SYSAFENForm
 	Inherits System.Windows.Forms.Form
 	

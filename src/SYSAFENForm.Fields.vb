@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Public Class SYSAFENForm
     Inherits System.Windows.Forms.Form
 

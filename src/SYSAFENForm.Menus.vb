@@ -1,9 +1,5 @@
-Imports System.IO
-Imports System.Drawing.Printing
-Imports System.Security.Cryptography
 Imports System.Net.Mail
 Imports System.Net
-Imports System.Threading.Thread
 
 Partial Public Class SYSAFENForm
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,4 @@
-Imports System.Data.OleDb
 Imports System.IO
-Imports System.Text
-Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class SYSAFENForm
     Inherits System.Windows.Forms.Form
 

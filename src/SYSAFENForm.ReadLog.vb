@@ -1,14 +1,3 @@
-Imports Microsoft.VisualBasic
-Imports System
-Imports System.Drawing
-Imports System.Windows.Forms
-Imports System.Data.OleDb
-Imports System.IO
-Imports System.Printing
-Imports System.Drawing.Printing
-Imports System.Windows.Forms.DataGridViewCellStyle
-
-
 Partial Public Class SYSAFENForm
     Inherits System.Windows.Forms.Form
 
