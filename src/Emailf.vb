@@ -25,7 +25,6 @@ Class Emailf
         Else
             konstdatei = My.Application.Info.DirectoryPath & "\" & SYSAFENCallD & ".SYSAFEN"
 
-            ok = False
             ok = Dir(konstdatei) <> ""
             Try
                 If ok Then
@@ -120,7 +119,6 @@ Class Emailf
         Dim user As String
         Dim pwd1 As String
         Dim textz As String
-        Dim pwc2 As String
         abser = absmail.Text
         empfaenger = empfmail.Text
         betreff = betrmail.Text
@@ -129,18 +127,15 @@ Class Emailf
         pwd1 = pwdmail.Text
         textz = textmail.Text
         Dim mycrypt3 As New Simple3Des("B#B*T!")
-        pwc2 = mycrypt3.EncryptData(pwd1)
-        pwd1 = pwc2
+        pwd1 = mycrypt3.EncryptData(pwd1)
         maildaten = abser & ";" & empfaenger & ";" & betreff & ";" & host & ";" & user & ";" & pwd1 & ";" & textz
 
         Dim ok As Boolean
         Dim konstdatei As String
 
-        konstdatei = ""
         ok = Len(SYSAFENCall) = 0
         If ok Then Exit Sub
         konstdatei = My.Application.Info.DirectoryPath & "\" & SYSAFENCall & ".SYSAFEN"
-        ok = False
         ok = Dir(konstdatei) <> ""
         If ok Then
             FileOpen(4, konstdatei, OpenMode.Output)

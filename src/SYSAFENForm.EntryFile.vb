@@ -203,11 +203,9 @@ Partial Public Class SYSAFENForm
 				PrintLine(2, "       Länder gearbeitet  :   " & SYSAFENLand(0).Text & " " & SYSAFENLand(1).Text & " " & SYSAFENLand(2).Text & " " & SYSAFENLand(3).Text & " " & SYSAFENLand(4).Text & " " & SYSAFENLand(5).Text & " " & SYSAFENLand(6).Text)
 				
 				PrintLine(2, "  ")
-				Dim ri As Integer
-				ri = Len(db_name)
 				' Finds the last non-blank character; an empty or all-blank name leaves i at 0 and
 				' prints an empty name.
-				For i = ri To 1 Step -1
+				For i = Len(db_name) To 1 Step -1
 					If Mid(db_name, i, 1) <> " " Then Exit For
 				Next i
 				db_name1 = VB.Left(db_name, i)
@@ -217,7 +215,7 @@ Partial Public Class SYSAFENForm
 			End If
 			
 			If Logblatt.Checked = True Then
-				LSeite = CStr(0) '                                 Umbruchstellen
+				LSeite = 0 '                                 Umbruchstellen
 				
 				' Channel 1 may still be open from an earlier pass; the error when it is not open
 				' is ignored.
@@ -263,7 +261,7 @@ Partial Public Class SYSAFENForm
 						
 						' Leading zeros become blanks for right alignment, e.g. 87 gives "0087"
 						' and then "  87"; a zero distance prints "  --".
-						delim = Format(CDbl(km), "0000")
+						delim = Format(km, "0000")
 						For i = 1 To Len(delim)
 							If Mid(delim, i, 1) <> "0" Then Exit For
 							If Mid(delim, i, 1) = "0" Then Mid(delim, i, 1) = " "
@@ -279,7 +277,7 @@ Partial Public Class SYSAFENForm
 						
 						LZeile = LZeile + 1
 						' Only an exact count of 49 calls kopf.
-						If LZeile = 49 Then Call kopf() 'EVTL. Var. Anpassen
+						If LZeile = 49 Then kopf() 'EVTL. Var. Anpassen
 						
 					End If
 				Loop 'ENDE

@@ -130,7 +130,6 @@ Partial Public Class SYSAFENForm
 
 
     Public Sub RALNOFEN1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RALNOFEN.Click
-        Dim Index As Short = RALNOFEN.GetIndex(eventSender)
         Homepage.Show()
     End Sub
 
@@ -159,7 +158,6 @@ Partial Public Class SYSAFENForm
     End Sub
 
     Private Sub rkg_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rkg.Leave
-        Dim Index As Short = rkg.GetIndex(eventSender)
         ' Totals the three weight boxes into rkg(3). An empty box counts as 0, and text that
         ' is not a number is reset to 0 and adds nothing. Zeros are shown blank afterwards.
         ' For example 3, empty and 4 give 7.

@@ -67,7 +67,6 @@ Partial Public Class SYSAFENForm
         Dim mailknz As Boolean = False
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        mailknz = False
         ' Dir returns an empty string when the file does not exist, and then no settings are read.
         mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
         If mailknz Then
@@ -203,7 +202,6 @@ Partial Public Class SYSAFENForm
 
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        mailknz = False
         mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
         If mailknz Then
 
@@ -368,7 +366,6 @@ Partial Public Class SYSAFENForm
         If SYSAFENCallR = "" Then Exit Sub
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        mailknz = False
         mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
         ' An existing settings file is only overwritten, never created. Output mode truncates it
         ' and all eleven records are rewritten.
@@ -382,7 +379,7 @@ Partial Public Class SYSAFENForm
         WriteLine(4, vorspann)
         WriteLine(4, maildaten)
         For i = 0 To 10
-            WriteLine(4, CStr(Konst(i)))
+            WriteLine(4, Konst(i))
         Next
 
         FileClose(4)   ' Alle geoffneten Dateien schliessen. 
@@ -414,7 +411,6 @@ Partial Public Class SYSAFENForm
         BBTODXkm.Text = ""
         BBTODXLoc.Text = ""
 
-        Dim maxzk As String = ""
         db_contest = ""
         db_wg = ""
         db_call = ""
@@ -424,7 +420,6 @@ Partial Public Class SYSAFENForm
         db_str = ""
         db_ort = ""
         db_rx = ""
-        Dim db_band As String = ""
         db_pw = ""
         db_est = ""
         db_ant = ""
@@ -436,7 +431,6 @@ Partial Public Class SYSAFENForm
         db_la = ""
         db_pkt = ""
         db_odx = ""
-        Dim e As String = ""
         SYSAFENTelefon.Text = ""
         For i As Integer = 0 To 2
             tkg(i).Text = ""

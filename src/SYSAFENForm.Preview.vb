@@ -74,20 +74,11 @@ Partial Public Class SYSAFENForm
     Private Sub printme(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         'Daten drucken nicht LL steuerung
-        Dim i, y As Long
-
         Dim out_font As New Font("Courier New", 10, FontStyle.Bold)
-        Dim out_height As Single = out_font.GetHeight(e.Graphics)
 
-
-        Dim Taskformat As New StringFormat
-        Taskformat.Alignment = StringAlignment.Center
-
-        i = 50
-        y = 120
         ' The whole text is drawn in one call at 50/120 and HasMorePages is never set, so output
         ' is always a single page.
-        e.Graphics.DrawString(log, out_font, Brushes.Black, i, y)
+        e.Graphics.DrawString(log, out_font, Brushes.Black, 50, 120)
         out_font.Dispose()
 
 
@@ -101,11 +92,8 @@ Partial Public Class SYSAFENForm
     'Code für Antenne notwendig
     Private Sub SYSAFENAnt_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles SYSAFENAnt.KeyDown
 
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
-
         'Hilfe
-        If KeyCode = System.Windows.Forms.Keys.F1 Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.F1 Then
             ' F1 in the antenna field opens the antenna code help.
             Antennencode.Show()
         End If
@@ -114,8 +102,6 @@ Partial Public Class SYSAFENForm
 
     'Länder als Großbuchstaben zur Steuerung
     Private Sub SYSAFENLand_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SYSAFENLand.Leave
-
-        Dim Index As Short = SYSAFENLand.GetIndex(eventSender)
 
         ' Leaving any one of the seven country boxes upper-cases all of them, indices 0 to 6.
         For i = 0 To 6

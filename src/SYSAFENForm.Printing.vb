@@ -11,12 +11,9 @@ Partial Public Class SYSAFENForm
        PrintPageEventArgs)
 
         'Ein grosser Druck kann über mehrere Seiten ausgegeben werden.
-        Dim linesPerPage As Single = 70
+        Dim linesPerPage As Single
         Dim count As Integer = 0
         Dim leftMargin As Single = ev.MarginBounds.Left
-        ' The line count below uses the height inside the margins, not this paper height, so
-        ' every line stays on the printable area.
-        Dim paperSize As Object = ev.PageSettings.PaperSize
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
         Dim yPos As Single = 0
@@ -56,9 +53,6 @@ Partial Public Class SYSAFENForm
 
         Dim pd As PrintDialog = New PrintDialog()
 
-        Dim psd As PageSetupDialog = New PageSetupDialog()
-
-        Dim setpg As PageSetupDialog = New PageSetupDialog()
         fileToPrint = pfad.Path & "\" & SYSAFENDatei1.Text
 
         If SYSAFENDatei1.Text = "" Then
@@ -104,7 +98,7 @@ Partial Public Class SYSAFENForm
 
         Try
             fileToPrint = pfad.Path & "\" & SYSAFENDatei1.Text
-            Dim Proc As Process = Process.Start(pProzess, """" & fileToPrint & """")
+            Process.Start(pProzess, """" & fileToPrint & """")
         Catch
             ' Any failure to start the process shows this message.
             MsgBox(pProzess & vbCrLf & " ist nicht installiert!", MsgBoxStyle.Information, "Ausdruck nicht möglich")

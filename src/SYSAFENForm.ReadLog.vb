@@ -61,11 +61,9 @@ Partial Public Class SYSAFENForm
             Loop
             FileClose(1) : ContestBez.Text = db_contest
             FileOpen(1, bbtin, OpenMode.Input)
-            Dim dat As String
             Do Until EOF(1)
                 st = LineInput(1)
                 If Mid(st, 1, 5) = "TDate" Then
-                    dat = Mid(st, 7, 8)
                     ' TDate holds YYYYMMDD from column 7 and is stored as "DD.MM.YYYY"; the file
                     ' name below depends on that layout.
                     bbtdatum = Mid(st, 13, 2) & "." & Mid(st, 11, 2) & "." & Mid(st, 7, 4)
@@ -267,7 +265,7 @@ Partial Public Class SYSAFENForm
             ' Without RCall no station file name can be built.
             If Len(db_call1) = 0 Then Exit Sub
             konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-            Info.Text3.Text = konstdatei : dex = False
+            Info.Text3.Text = konstdatei
             dex = Dir(konstdatei, FileAttribute.Normal) <> ""
             ' Creates a station file when none exists, so the load below has something to read.
             If dex = False Then initkonst(konstdatei)
@@ -281,7 +279,7 @@ Partial Public Class SYSAFENForm
         Menue11.Enabled = True
         If Len(SYSAFENCallR) = 0 Then Exit Sub
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        dex = False : dex = Dir(konstdatei, FileAttribute.Normal) <> ""
+        dex = Dir(konstdatei, FileAttribute.Normal) <> ""
         If dex = True Then
             ' Station file layout: header, mail data, then 11 records, one per section A to K at
             ' indexes 0 to 10.

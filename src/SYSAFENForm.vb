@@ -183,7 +183,7 @@ Partial Public Class SYSAFENForm
     Private printFont As System.Drawing.Font
     Private streamToPrint As System.IO.StreamReader
     Private fileToPrint As String
-    Private LSeite As String
+    Private LSeite As Integer
     Private LZeile As Integer
 
 #End Region

@@ -21,8 +21,7 @@ Friend Class Antennencode
         path = My.Application.Info.DirectoryPath & "\antcode.txt"
         FileOpen(5, path, OpenMode.Input)
         While Not EOF(5)
-            Dim aLine As Object = LineInput(5)
-            code.Items.Add(aLine)
+            code.Items.Add(LineInput(5))
         End While
 
         ' The file needs at least two lines. This also fires SelectedIndexChanged, which sets the
