@@ -135,11 +135,10 @@ Partial Public Class SYSAFENForm
 
     Public Sub drive_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles drive.SelectedIndexChanged
         Try
-            ' A drive that is not ready throws here, so a message is shown instead; 48 gives
-            ' the exclamation icon.
+            ' A drive that is not ready throws here, so a message is shown instead.
             pfad.Path = drive.Drive
         Catch ex As Exception
-            MsgBox("Laufwerk unzulässig", 48)
+            MsgBox("Laufwerk unzulässig", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

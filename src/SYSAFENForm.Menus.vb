@@ -19,11 +19,11 @@ Partial Public Class SYSAFENForm
             Next i
 
             PrintLine(2, "                                                   Zwischensumme   " & kzwi)
-            PrintLine(2, Chr(12))
+            PrintLine(2, vbFormFeed)
         Else
             ' With no subtotal, the page is only ejected when a cover sheet has been printed
             ' before it.
-            If Deckblatt.Checked Then PrintLine(2, Chr(12))
+            If Deckblatt.Checked Then PrintLine(2, vbFormFeed)
         End If
 
         ' The line count restarts for the new page, and the page number is raised before it is
@@ -498,7 +498,7 @@ Partial Public Class SYSAFENForm
 
         Dim help As String
         help = My.Application.Info.DirectoryPath & "\SYSAFEN Deckblatt.chm"
-        HtmlHelp(0, help, 0, 0)
+        HtmlHelp(0, help, HH_DISPLAY_TOPIC, 0)
 
     End Sub
     Public Sub Menue32_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Menue32.Click
@@ -557,7 +557,7 @@ Partial Public Class SYSAFENForm
             FileClose(4)   ' Alle geoffneten Dateien schliessen. 
         Catch ex As Exception
             FileClose(4)
-            MsgBox(My.Application.Info.DirectoryPath, 64, "EU_COUNTRY.TXT nicht vorhanden!")
+            MsgBox(My.Application.Info.DirectoryPath, MsgBoxStyle.Information, "EU_COUNTRY.TXT nicht vorhanden!")
         End Try
     End Sub
 

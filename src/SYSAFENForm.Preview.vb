@@ -44,7 +44,7 @@ Partial Public Class SYSAFENForm
                 zeile = LineInput(3)
                 ' Reading stops at the first line that is only a form feed, so just the first page
                 ' of the sheet file is previewed and printed.
-                If zeile = Chr(12) Then Exit Do
+                If zeile = vbFormFeed Then Exit Do
                 ' LineInput drops the line end, so CRLF is added back to keep the sheet's line
                 ' layout for DrawString.
                 zeile = zeile & vbCrLf
