@@ -4,7 +4,7 @@ Class Emailf
     Dim maildaten As String
     Dim konst(10) As String
     Dim SYSAFENCallD As String
-    Private Sub Email_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Emailf_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim abser As String
         Dim empfaenger As String
         Dim mailtext As String
@@ -102,14 +102,13 @@ Class Emailf
     End Sub
 
     Private Sub speichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles speichern.Click
-        Dim SYSAFENCall As String
-        SYSAFENCall = ""
+        SYSAFENCallD = ""
         Dim I As Integer
         I = 1
 
         Do
             If Mid(SYSAFENForm.db_call1, I, 1) = " " Then Exit Do
-            SYSAFENCall = SYSAFENCall & Mid(SYSAFENForm.db_call1, I, 1)
+            SYSAFENCallD = SYSAFENCallD & Mid(SYSAFENForm.db_call1, I, 1)
             I = I + 1
         Loop While I <= 12
         Dim abser As String
@@ -133,9 +132,9 @@ Class Emailf
         Dim ok As Boolean
         Dim konstdatei As String
 
-        ok = Len(SYSAFENCall) = 0
+        ok = Len(SYSAFENCallD) = 0
         If ok Then Exit Sub
-        konstdatei = My.Application.Info.DirectoryPath & "\" & SYSAFENCall & ".SYSAFEN"
+        konstdatei = My.Application.Info.DirectoryPath & "\" & SYSAFENCallD & ".SYSAFEN"
         ok = Dir(konstdatei) <> ""
         If ok Then
             FileOpen(4, konstdatei, OpenMode.Output)

@@ -10,9 +10,9 @@ Partial Public Class SYSAFENForm
 	''' a kilometre sum, and finally enables the display, print and email items.
 	''' </summary>
 	Private Sub textdatei()
-		Dim tkm1, tkm2, tkm3, tkm4, tkm5, tkm6, tkm7 As String
-		Dim ptkm As Double
-		Dim rsgcall, repempf, rsgname, delim, dt7 As String
+		Dim teil1, teil2, teil3, gew1, gew2, gew3, gew4 As String
+		Dim gewicht As Double
+		Dim nrgeg, rsterh, loc, kmtext, dt7 As String
 		Dim i, lp As Integer
 		
 		kmzwisu = 0 'Zwischensumme Kilometer
@@ -119,51 +119,51 @@ Partial Public Class SYSAFENForm
 				Do While Len(db_est) < 8
 					db_est = db_est & " "
 				Loop
-				tkm1 = tkg(0).Text
-				tkm2 = tkg(1).Text
-				tkm3 = tkg(2).Text
+				teil1 = tkg(0).Text
+				teil2 = tkg(1).Text
+				teil3 = tkg(2).Text
 				
-				Do While Len(tkm1) < 29
-					tkm1 = tkm1 & " "
+				Do While Len(teil1) < 29
+					teil1 = teil1 & " "
 				Loop
 				
-				Do While Len(tkm2) < 29
-					tkm2 = tkm2 & " "
+				Do While Len(teil2) < 29
+					teil2 = teil2 & " "
 				Loop
 				
-				Do While Len(tkm3) < 29
-					tkm3 = tkm3 & " "
+				Do While Len(teil3) < 29
+					teil3 = teil3 & " "
 				Loop
 				
 				
 				' Empty or non-numeric weight text counts as 0 and prints as 0.00.
 				Try
-					ptkm = rkg(0).Text
+					gewicht = rkg(0).Text
 				Catch
-					ptkm = 0
+					gewicht = 0
 				End Try
 				
 				
-				tkm4 = Format(ptkm, "#0.00")
+				gew1 = Format(gewicht, "#0.00")
 				Try
-					ptkm = rkg(1).Text
+					gewicht = rkg(1).Text
 				Catch
-					ptkm = 0
+					gewicht = 0
 				End Try
-				tkm5 = Format(ptkm, "#0.00")
+				gew2 = Format(gewicht, "#0.00")
 				Try
-					ptkm = rkg(2).Text
+					gewicht = rkg(2).Text
 				Catch
-					ptkm = 0
+					gewicht = 0
 				End Try
 				
-				tkm6 = Format(ptkm, "#0.00")
+				gew3 = Format(gewicht, "#0.00")
 				Try
-					ptkm = rkg(3).Text
+					gewicht = rkg(3).Text
 				Catch
-					ptkm = 0
+					gewicht = 0
 				End Try
-				tkm7 = Format(ptkm, "#0.00")
+				gew4 = Format(gewicht, "#0.00")
 				
 				Do While Len(db_anth) < 20
 					db_anth = db_anth & " "
@@ -187,11 +187,11 @@ Partial Public Class SYSAFENForm
 				PrintLine(2, "       ____________________________________________________________________________")
 				PrintLine(2, "       Station                                 | Gewichtsaufteilung             kg")
 				PrintLine(2, "       ¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯|¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯")
-				PrintLine(2, "       TX: " & VB.Left(db_tx, 20) & " Pout: " & db_pw & "W | " & tkm1 & tkm4)
-				PrintLine(2, "       RX: " & VB.Left(db_rx, 20) & " E.St: " & VB.Left(db_est, 8) & " | " & tkm2 & tkm5)
+				PrintLine(2, "       TX: " & VB.Left(db_tx, 20) & " Pout: " & db_pw & "W | " & teil1 & gew1)
+				PrintLine(2, "       RX: " & VB.Left(db_rx, 20) & " E.St: " & VB.Left(db_est, 8) & " | " & teil2 & gew2)
 				
-				PrintLine(2, "       Ant: " & VB.Left(db_ant, 20) & "Code: " & VB.Left(SYSAFENAnt.Text, 8) & " | " & tkm3 & tkm6)
-				PrintLine(2, "       m über Grund: " & VB.Left(db_anth, 4) & "                      | Gesamtgewicht                " & tkm7)
+				PrintLine(2, "       Ant: " & VB.Left(db_ant, 20) & "Code: " & VB.Left(SYSAFENAnt.Text, 8) & " | " & teil3 & gew3)
+				PrintLine(2, "       m über Grund: " & VB.Left(db_anth, 4) & "                      | Gesamtgewicht                " & gew4)
 				
 				PrintLine(2, "       ¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯¯")
 				PrintLine(2, "  ")
@@ -237,7 +237,7 @@ Partial Public Class SYSAFENForm
 					zeile = LineInput(1)
 					If Mid(zeile, 1, 4) = "[END" Then Exit Do 'SYSAFEN Datei
 					If Len(zeile) <> 0 Then
-						Dim tlog(), tdatum, clock, tady, cmode, trig As String
+						Dim tlog(), tdatum, clock, tcall, rstgeg, nrerh As String
 						' Each record needs at least 12 semicolon-separated fields, as index 11 is
 						' read.
 						tlog = Split(zeile, ";")
@@ -245,35 +245,35 @@ Partial Public Class SYSAFENForm
 						tdatum = Mid(tlog(0), 5, 2) & "." & Mid(tlog(0), 3, 2) & "." & Mid(tlog(0), 1, 2)
 						clock = Mid(tlog(1), 1, 2) & ":" & Mid(tlog(1), 3, 4)
 						
-						tady = tlog(2) 'CALL
+						tcall = tlog(2) 'CALL
 						' The length is checked before each space is added, so calls end at least
 						' 16 wide, and a longer call still gets one space.
 						Do
-							lp = Len(tady)
-							tady &= " "
+							lp = Len(tcall)
+							tcall &= " "
 						Loop While lp < 15
-						cmode = tlog(4) 'HF-Mode
-						rsgcall = tlog(5) 'RST gesandt
-						repempf = tlog(6) 'rapport empfangen
-						trig = tlog(7) 'locator
-						rsgname = tlog(9)
+						rstgeg = tlog(4) 'RST gegeben
+						nrgeg = tlog(5) 'lfd. Nr. gegeben
+						rsterh = tlog(6) 'RST erhalten
+						nrerh = tlog(7) 'lfd. Nr. erhalten
+						loc = tlog(9) 'Locator
 						km = tlog(10) 'Kilometer
 						
 						' Leading zeros become blanks for right alignment, e.g. 87 gives "0087"
 						' and then "  87"; a zero distance prints "  --".
-						delim = Format(km, "0000")
-						For i = 1 To Len(delim)
-							If Mid(delim, i, 1) <> "0" Then Exit For
-							If Mid(delim, i, 1) = "0" Then Mid(delim, i, 1) = " "
+						kmtext = Format(km, "0000")
+						For i = 1 To Len(kmtext)
+							If Mid(kmtext, i, 1) <> "0" Then Exit For
+							If Mid(kmtext, i, 1) = "0" Then Mid(kmtext, i, 1) = " "
 						Next i
-						If km = 0 Then delim = "  --"
+						If km = 0 Then kmtext = "  --"
 						dt7 = tlog(11) 'Datum Eintrag mit anzeigen in Letter zur Kontrolle
 						
 						' kmzwisu is reset at the start of this method, kmsu is not.
 						kmzwisu = kmzwisu + km 'Summierung kmzwisu - Summe Tagessatz wird gedruckt,
 						kmsu = kmsu + km 'kmsu - Gesamtpunktesumme wird gedruckt.
 						
-						PrintLine(2, "        " & tdatum & "  " & clock & "  " & tady & " " & cmode & "  " & rsgcall & "  " & repempf & "  " & trig & "  " & rsgname & "  " & delim)
+						PrintLine(2, "        " & tdatum & "  " & clock & "  " & tcall & " " & rstgeg & "  " & nrgeg & "  " & rsterh & "  " & nrerh & "  " & loc & "  " & kmtext)
 						
 						LZeile = LZeile + 1
 						' Only an exact count of 49 calls kopf.
@@ -285,12 +285,12 @@ Partial Public Class SYSAFENForm
 			
 			' The sum line is left out when the total is zero; 1234 prints as " 1234".
 			If kmzwisu <> 0 Then
-				delim = Format(kmzwisu, "00000")
-				For i = 1 To Len(delim)
-					If Mid(delim, i, 1) <> "0" Then Exit For
-					If Mid(delim, i, 1) = "0" Then Mid(delim, i, 1) = " "
+				kmtext = Format(kmzwisu, "00000")
+				For i = 1 To Len(kmtext)
+					If Mid(kmtext, i, 1) <> "0" Then Exit For
+					If Mid(kmtext, i, 1) = "0" Then Mid(kmtext, i, 1) = " "
 				Next i
-				PrintLine(2, "                                                            Summe  " & delim) 'Tagessumme kmzwisu.000
+				PrintLine(2, "                                                            Summe  " & kmtext) 'Tagessumme kmzwisu.000
 			End If
 			FileClose(1) 'SYSAFEN-Datei
 			FileClose(2) 'Output-Datei

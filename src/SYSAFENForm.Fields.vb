@@ -129,7 +129,7 @@ Partial Public Class SYSAFENForm
     End Sub
 
 
-    Public Sub RALNOFEN1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RALNOFEN.Click
+    Public Sub RALNOFEN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RALNOFEN.Click
         Homepage.Show()
     End Sub
 

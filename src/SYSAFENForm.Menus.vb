@@ -55,7 +55,7 @@ Partial Public Class SYSAFENForm
         Homepagebbt.Show()
     End Sub
 
-    Private Sub ralnofen1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ralnofen1.Click
+    Private Sub ralnofen1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ralnofen1.Click
         Homepage.Show()
 
     End Sub
@@ -64,12 +64,12 @@ Partial Public Class SYSAFENForm
 
         If SYSAFENCallR = "" Then Exit Sub
 
-        Dim mailknz As Boolean = False
+        Dim vorhanden As Boolean
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
         ' Dir returns an empty string when the file does not exist, and then no settings are read.
-        mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
-        If mailknz Then
+        vorhanden = Dir(konstdatei, FileAttribute.Normal) <> ""
+        If vorhanden Then
 
             FileOpen(4, konstdatei, OpenMode.Input)    ' Datei zum Lesenoffnen.
 
@@ -198,12 +198,12 @@ Partial Public Class SYSAFENForm
         If SYSAFENCallR = "" Then Exit Sub
 
 
-        Dim mailknz As Boolean = False
+        Dim vorhanden As Boolean
 
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
-        If mailknz Then
+        vorhanden = Dir(konstdatei, FileAttribute.Normal) <> ""
+        If vorhanden Then
 
             FileOpen(4, konstdatei, OpenMode.Input)    ' Datei zum Lesenoffnen.
 
@@ -288,7 +288,7 @@ Partial Public Class SYSAFENForm
     Public Sub Menue12_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Menue12.Click
 
 
-        Dim mailknz As Boolean = False
+        Dim vorhanden As Boolean
 
         Dim num As Double = 0
 
@@ -366,10 +366,10 @@ Partial Public Class SYSAFENForm
         If SYSAFENCallR = "" Then Exit Sub
 
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        mailknz = Dir(konstdatei, FileAttribute.Normal) <> ""
+        vorhanden = Dir(konstdatei, FileAttribute.Normal) <> ""
         ' An existing settings file is only overwritten, never created. Output mode truncates it
         ' and all eleven records are rewritten.
-        If Not mailknz Then Exit Sub
+        If Not vorhanden Then Exit Sub
         FileOpen(4, konstdatei, OpenMode.Output)
 
         ' konstlesen skips the first field and reads the phone number from the second, so both

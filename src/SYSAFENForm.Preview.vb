@@ -111,7 +111,7 @@ Partial Public Class SYSAFENForm
 
     End Sub
 
-    Private Sub BBTkombi_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SYSAFENKombi.Leave
+    Private Sub SYSAFENKombi_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SYSAFENKombi.Leave
         ' Exact, case-sensitive match; any text other than "J" or "N" leaves BBTHFreq as it was.
         If SYSAFENKombi.Text = "J" Then
             BBTHFreq.Enabled = True

@@ -16,7 +16,7 @@ Partial Public Class SYSAFENForm
         Next i
         SYSAFENDateiL = Mid(SYSAFENDateiL, 1, i1) & "L.txt"
         Dim st As String = ""
-        Dim dex As Boolean
+        Dim vorhanden As Boolean
         vorspann = ""
         maildaten = ""
         If SYSAFENDatei0.Text <> "" Then
@@ -266,9 +266,9 @@ Partial Public Class SYSAFENForm
             If Len(db_call1) = 0 Then Exit Sub
             konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
             Info.Text3.Text = konstdatei
-            dex = Dir(konstdatei, FileAttribute.Normal) <> ""
+            vorhanden = Dir(konstdatei, FileAttribute.Normal) <> ""
             ' Creates a station file when none exists, so the load below has something to read.
-            If dex = False Then initkonst(konstdatei)
+            If vorhanden = False Then initkonst(konstdatei)
             Menue11.Text = db_call1 & ".SYSAFEN laden"
             Menue12.Text = db_call1 & ".SYSAFEN speichern"
             Menue13.Text = db_call1 & ".SYSAFEN anzeigen"
@@ -279,8 +279,8 @@ Partial Public Class SYSAFENForm
         Menue11.Enabled = True
         If Len(SYSAFENCallR) = 0 Then Exit Sub
         konstdatei = My.Application.Info.DirectoryPath & "\" & db_call1 & ".SYSAFEN"
-        dex = Dir(konstdatei, FileAttribute.Normal) <> ""
-        If dex = True Then
+        vorhanden = Dir(konstdatei, FileAttribute.Normal) <> ""
+        If vorhanden = True Then
             ' Station file layout: header, mail data, then 11 records, one per section A to K at
             ' indexes 0 to 10.
             FileOpen(4, konstdatei, OpenMode.Input) : Input(4, vorspann) : Input(4, maildaten)

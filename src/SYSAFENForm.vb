@@ -110,7 +110,7 @@ Partial Public Class SYSAFENForm
     Private db_pktges As String
     Private db_odx As String
     Private db_datei As String
-    Private bbtdatum As String ' Diese Datei enthält die SYSAFEN Daten
+    Private bbtdatum As String ' Datum des Contests, TT.MM.JJJJ
     Private db_contest As String
 
     Private SYSAFENCallR As String
