@@ -128,9 +128,7 @@ Partial Public Class SYSAFENForm
         ' The password is stored encrypted in the settings file and is only decrypted here, just
         ' before it goes into the credentials. An empty one stays empty.
         Dim skey As New Simple3Des("B#B*T!")
-        Dim s As String = ""
-        If Pwd <> "" Then s = skey.DecryptData(Pwd)
-        Pwd = s
+        If Pwd <> "" Then Pwd = skey.DecryptData(Pwd)
 
         Inh = ""
         Do While i1 <= Len(maildaten)
