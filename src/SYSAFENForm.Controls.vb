@@ -1,9 +1,5 @@
 Partial Public Class SYSAFENForm
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' WithEvents lets any handler with a Handles clause on these fields attach automatically.
-    ''' Assigning a new control to a field moves those handlers to the new instance.
-    ''' </summary>
     Public WithEvents BBTQTH As System.Windows.Forms.TextBox
     Public WithEvents BBTDOK As System.Windows.Forms.TextBox
     Public WithEvents SYSAFENCall As System.Windows.Forms.TextBox
@@ -28,16 +24,8 @@ Partial Public Class SYSAFENForm
     Public WithEvents Kombi As System.Windows.Forms.Label
     Public WithEvents QTH As System.Windows.Forms.Label
     Public WithEvents DOK As System.Windows.Forms.Label
-    ''' <summary>
-    ''' Call is a reserved word in Visual Basic, so a member named Call would need brackets
-    ''' everywhere it is used.
-    ''' </summary>
     Public WithEvents call_Renamed As System.Windows.Forms.Label
     Public WithEvents Kopf1 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' Control arrays let one handler serve several controls. The handler tells them apart with the
-    ''' array's GetIndex on the sender.
-    ''' </summary>
     Public WithEvents SYSAFENLand As Compatibility.VB6.TextBoxArray
     Public WithEvents RALNOFEN As Compatibility.VB6.ToolStripMenuItemArray
     Public WithEvents Menue1 As Compatibility.VB6.ToolStripMenuItemArray

@@ -4,40 +4,25 @@ Partial Public Class SYSAFENForm
 
 #Region " Windows Form Designer generated code "
 
-    ''' <summary>
-    ''' The debugger steps over this constructor.
-    ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
-        ' InitializeComponent must run after the base constructor. Until it returns, every control
-        ' field below is Nothing.
         MyBase.New()
         InitializeComponent()
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
-        ' Managed components are disposed only on an explicit Dispose, not when the finalizer
-        ' calls this.
         If Disposing Then
-            ' This stays Nothing when the form holds no component that needs the container, so it
-            ' must be checked first.
             If Not components Is Nothing Then
                 components.Dispose()
             End If
         End If
-        ' This call is outside both If blocks so the base form always releases its window handle,
-        ' even when components is Nothing or Disposing is False.
         MyBase.Dispose(Disposing)
     End Sub
 
     Private components As System.ComponentModel.IContainer
 
     Public ToolTip1 As System.Windows.Forms.ToolTip
-    ''' <summary>
-    ''' For a WithEvents field, assigning another control detaches its Handles routines from the old
-    ''' one and attaches them to the new one.
-    ''' </summary>
     Public WithEvents dateierw As System.Windows.Forms.TextBox
     Public WithEvents SYSAFENTelefon As System.Windows.Forms.TextBox
     Public WithEvents _SYSAFENLand_6 As System.Windows.Forms.TextBox
@@ -124,34 +109,16 @@ Partial Public Class SYSAFENForm
     Private konstdatei As String
     Private vorspann As String
     Private maildaten As String
-    ''' <summary>
-    ''' The upper bound is inclusive, so this holds 11 entries, Konst(0) to Konst(10).
-    ''' </summary>
     Private Konst(10) As String
-    ''' <summary>
-    ''' No size is given, so this is Nothing until it is assigned or ReDim'd, and indexing it before
-    ''' then throws.
-    ''' </summary>
     Private asatz() As String
-    ''' <summary>
-    ''' In VB.NET one As clause types every name in the list, so all four are String, not Variant as
-    ''' in VB6.
-    ''' </summary>
     Private aufk1, aufk2, aufk3, aufk4 As String
     Private auft1, auft2, auft3 As String
     Private kg3 As Double
-    ''' <summary>
-    ''' All four are Integer. They are class fields, so their values persist between calls and are
-    ''' shared by every method of the form.
-    ''' </summary>
     Private i, i1, i2, j As Integer
 
 
     'Laenderliste
     Private laender(300, 2) As String
-    ''' <summary>
-    ''' The upper bound is inclusive, giving 11 entries indexed 0 to 10.
-    ''' </summary>
     Private laender1(10) As String
 
     Private Abs As String
@@ -164,10 +131,6 @@ Partial Public Class SYSAFENForm
     Private db_name1 As String
     Private versionb As Boolean
 
-    ''' <summary>
-    ''' HtmlHelpA is the ANSI entry point. A Declare without Ansi or Unicode marshals its String
-    ''' arguments as ANSI, which matches it.
-    ''' </summary>
     Private Declare Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" ( _
           ByVal hwndCaller As Integer, _
           ByVal pszFile As String, _
@@ -175,9 +138,6 @@ Partial Public Class SYSAFENForm
           ByVal dwData As Integer _
         ) As Integer
 
-    ''' <summary>
-    ''' The S suffix makes this a Short literal. It widens to Integer when passed as uCommand.
-    ''' </summary>
     Private Const HH_DISPLAY_TOPIC As Short = &H0S
 
     Private printFont As System.Drawing.Font
