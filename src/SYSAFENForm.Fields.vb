@@ -33,7 +33,6 @@ Partial Public Class SYSAFENForm
                 If Mid(feld(2), 1, 1) = "F" Then lg = 1
                 If Mid(feld(2), 1, 1) = "G" Then lg = 1
                 If Mid(feld(2), 1, 1) = "M" Then lg = 1
-                If Mid(feld(2), 1, 1) = "F" Then lg = 1
                 If Mid(feld(2), 1, 3) = "HB9" Then lg = 2
                 If Mid(feld(2), 1, 3) = "HB0" Then lg = 3
                 ' laender needs at least 301 rows, with the prefix in column 0 and the country
